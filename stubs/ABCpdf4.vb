@@ -1,0 +1,132 @@
+' Stand-in for WebSupergoo.ABCpdf4, the commercial PDF library that the program was written for,
+' which can't be had here. Only the members that the program calls; the PDF work is done by
+' PDFsharp.
+Imports System.Globalization
+Imports System.IO
+Imports PdfSharp.Drawing
+Imports PdfSharp.Pdf
+Imports PdfSharp.Pdf.IO
+
+Namespace WebSupergoo.ABCpdf4
+
+    ''' <summary>
+    ''' Library settings. License is kept as given; nothing is checked.
+    ''' </summary>
+    Public Class XSettings
+        Public Shared Property License As String
+    End Class
+
+    ''' <summary>
+    ''' A rectangle in points; String is "left bottom right top". A new one is a US Letter page.
+    ''' </summary>
+    Public Class XRect
+        Public Left As Double = 0
+        Public Bottom As Double = 0
+        Public Right As Double = 612
+        Public Top As Double = 792
+
+        Public Property [String] As String
+            Get
+                Return String.Join(" ", New Double() {Left, Bottom, Right, Top}.Select(Function(v) v.ToString(CultureInfo.InvariantCulture)))
+            End Get
+            Set(ByVal value As String)
+                Dim parts() As Double = value.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(p) Double.Parse(p, CultureInfo.InvariantCulture)).ToArray()
+                Left = parts(0)
+                Bottom = parts(1)
+                Right = parts(2)
+                Top = parts(3)
+            End Set
+        End Property
+
+        Public ReadOnly Property Width As Double
+            Get
+                Return Right - Left
+            End Get
+        End Property
+
+        Public ReadOnly Property Height As Double
+            Get
+                Return Top - Bottom
+            End Get
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' A PDF document. Pages are counted from 1; Page is the current page, which AddImageDoc draws
+    ''' on. MediaBox sets the size of the pages that AddPage adds; after Read it is the first page's.
+    ''' </summary>
+    Public Class Doc
+        Private m_document As New PdfDocument()
+        Private m_bytes As Byte()
+        Private m_page As Integer
+
+        Public ReadOnly Property MediaBox As New XRect()
+        Public ReadOnly Property Rect As New XRect()
+
+        Public ReadOnly Property PageCount As Integer
+            Get
+                Return m_document.PageCount
+            End Get
+        End Property
+
+        Public Property Page As Integer
+            Get
+                Return m_page
+            End Get
+            Set(ByVal value As Integer)
+                m_page = value
+            End Set
+        End Property
+
+        Public Sub Read(ByVal path As String)
+            m_bytes = File.ReadAllBytes(path)
+            m_document = PdfReader.Open(New MemoryStream(m_bytes), PdfDocumentOpenMode.Import)
+            m_page = 1
+            Dim box As PdfRectangle = m_document.Pages(0).MediaBox
+            MediaBox.String = String.Join(" ", New Double() {box.X1, box.Y1, box.X2, box.Y2}.Select(Function(v) v.ToString(CultureInfo.InvariantCulture)))
+        End Sub
+
+        Public Function AddPage() As Integer
+            Dim newPage As PdfPage = m_document.AddPage()
+            newPage.MediaBox = New PdfRectangle(New XPoint(MediaBox.Left, MediaBox.Bottom), New XPoint(MediaBox.Right, MediaBox.Top))
+            Return m_document.PageCount
+        End Function
+
+        ''' <summary>
+        ''' Draws page pageNumber of source into Rect on the current page.
+        ''' </summary>
+        Public Sub AddImageDoc(ByVal source As Doc, ByVal pageNumber As Integer, ByVal sourceRect As XRect)
+            Dim target As PdfPage = m_document.Pages(m_page - 1)
+            Using form As XPdfForm = XPdfForm.FromStream(New MemoryStream(source.m_bytes))
+                form.PageNumber = pageNumber
+                Using gfx As XGraphics = XGraphics.FromPdfPage(target)
+                    gfx.DrawImage(form, Rect.Left - MediaBox.Left, MediaBox.Top - Rect.Top, Rect.Width, Rect.Height)
+                End Using
+            End Using
+        End Sub
+
+        ''' <summary>
+        ''' Adds all of source's pages at the end.
+        ''' </summary>
+        Public Sub Append(ByVal source As Doc)
+            Dim imported As PdfDocument = PdfReader.Open(New MemoryStream(source.m_bytes), PdfDocumentOpenMode.Import)
+            For Each sourcePage As PdfPage In imported.Pages
+                m_document.AddPage(sourcePage)
+            Next
+        End Sub
+
+        Public Sub Save(ByVal path As String)
+            m_document.Save(path)
+        End Sub
+
+        ''' <summary>
+        ''' Empties the document so that it can be used again.
+        ''' </summary>
+        Public Sub Clear()
+            m_document = New PdfDocument()
+            m_bytes = Nothing
+            m_page = 0
+        End Sub
+    End Class
+
+End Namespace
