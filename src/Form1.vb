@@ -217,9 +217,9 @@ Public Class Form1
                     Dim strArr() As String
                     sourceFilePath = .FileName
                     txtFileName.Text = sourceFilePath
-                    ' The name is the text after the last backslash, and the folder is the path
-                    ' with that name removed. For example, C:\Docs\a.pdf gives a.pdf and C:\Docs\.
-                    strArr = sourceFilePath.Split("\"c)
+                    ' The name is the text after the last backslash or slash, and the folder is
+                    ' the path with that name removed. For example, C:\Docs\a.pdf gives a.pdf and C:\Docs\.
+                    strArr = sourceFilePath.Split("\"c, "/"c)
 
                     sourceFileName = strArr(strArr.GetUpperBound(0))
                     InitDestDerectory = sourceFilePath.Replace(sourceFileName, "")
@@ -232,7 +232,6 @@ Public Class Form1
                     ' renamed.
                     If TabPDFPreview.TabCount > 1 Then
                         removePreFile()
-                        TabPDFPreview.TabPages.RemoveAt(0)
                         TabPDFPreview.TabPages(0).Text = sourceFileName
                     Else
 
@@ -636,8 +635,8 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Blanks every stored split name and removes one tab for each non-empty name. Removal errors
-    ''' are ignored.
+    ''' Blanks every stored split name and removes the tab after the source tab once for each
+    ''' non-empty name. Removal errors are ignored.
     ''' </summary>
     Private Sub removePreFile()
         Dim i, nextPos As Integer
@@ -646,7 +645,7 @@ Public Class Form1
         For i = 0 To pdf.splitFileNames.GetUpperBound(0)
             If Not pdf.splitFileNames(i) = "" Then
                 Try
-                    TabPDFPreview.TabPages.RemoveAt(nextPos)
+                    TabPDFPreview.TabPages.RemoveAt(1)
                 Catch ex As Exception
                 End Try
                 pdf.splitFileNames(i) = ""

@@ -1,0 +1,54 @@
+Public Class SplitTests
+    Inherits ProgramTest
+
+    Private Function ChooseSource(ByVal pages As Integer) As String
+        Dim source As String = MakePdf("source.pdf", pages)
+        ChoosingFile(Form.OFD, source, AddressOf Form.btnBrowseFile.PerformClick)
+        Return source
+    End Function
+
+    <Fact>
+    Public Sub ChoosingTheSourceReadsItAndShowsIt()
+        Form.Radioinside.Checked = True
+        Dim source As String = ChooseSource(3)
+        Assert.Equal(source, Form.txtFileName.Text)
+        Assert.Equal(Folder & "/", Form.txtDestination.Text)
+        Assert.Equal("source.pdf", Form.TabPDFPreview.TabPages(0).Text)
+        Assert.Equal(source, Form.pdfPreview.Text)
+    End Sub
+
+    <Fact>
+    Public Sub SplitIntoFilesOfNPages()
+        ChooseSource(5)
+        Form.txtpage.Text = "2"
+        Form.txtbasefile.Text = "part"
+        Dim messages As List(Of String) = Answering(AddressOf Form.btnSplit.PerformClick)
+        Assert.Equal({"File processing complete successfully."}, messages)
+        Assert.Equal({1, 2}, PagesOf(Path.Combine(Folder, "part_1.pdf")))
+        Assert.Equal({3, 4}, PagesOf(Path.Combine(Folder, "part_2.pdf")))
+        Assert.Equal({5}, PagesOf(Path.Combine(Folder, "part_3.pdf")))
+    End Sub
+
+    <Fact>
+    Public Sub AOnePageSourceGetsItsMessage()
+        Dim source As String = MakePdf("one.pdf", 1)
+        Dim messages As List(Of String) = ChoosingFile(Form.OFD, source, AddressOf Form.btnBrowseFile.PerformClick)
+        Assert.Single(messages)
+        Assert.StartsWith("No Action can be taken on a single page file", messages(0))
+    End Sub
+
+    <Fact>
+    Public Sub SplitByPageRanges()
+        ChooseSource(10)
+        Form.rdopagerng.Checked = True
+        Form.txtpagerange.Text = "1-3,5;9-7;1-10odd;2-8even"
+        Form.txtbasefile.Text = "part.pdf"
+        Dim messages As List(Of String) = Answering(AddressOf Form.btnSplit.PerformClick)
+        Assert.Equal({"File processing complete successfully."}, messages)
+        Assert.Equal({1, 2, 3, 5}, PagesOf(Path.Combine(Folder, "part_0.pdf")))
+        Assert.Equal({9, 8, 7}, PagesOf(Path.Combine(Folder, "part_1.pdf")))
+        Assert.Equal({1, 3, 5, 7, 9}, PagesOf(Path.Combine(Folder, "part_2.pdf")))
+        Assert.Equal({2, 4, 6, 8}, PagesOf(Path.Combine(Folder, "part_3.pdf")))
+        Assert.Empty(Directory.GetFiles(".", "temp*.pdf"))
+    End Sub
+End Class
