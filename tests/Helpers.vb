@@ -31,16 +31,26 @@ Public MustInherit Class ProgramTest
     End Sub
 
     ''' <summary>
-    ''' Writes a PDF of the given number of pages into Folder; page k is 100 + k points wide.
+    ''' Writes a PDF of the given number of pages into Folder, numbered from first; page k is
+    ''' 100 + k points wide.
     ''' </summary>
-    Protected Function MakePdf(ByVal name As String, ByVal pages As Integer) As String
+    Protected Function MakePdf(ByVal name As String, ByVal pages As Integer, Optional ByVal first As Integer = 1) As String
         Dim document As New PdfDocument()
-        For k As Integer = 1 To pages
+        For k As Integer = first To first + pages - 1
             document.AddPage().Width = PdfSharp.Drawing.XUnit.FromPoint(100 + k)
         Next
         Dim file As String = Path.Combine(Folder, name)
         document.Save(file)
         Return file
+    End Function
+
+    ''' <summary>
+    ''' Chooses a new split source of the given number of pages through Browse..., as a user does.
+    ''' </summary>
+    Protected Function ChooseSource(ByVal pages As Integer) As String
+        Dim source As String = MakePdf("source.pdf", pages)
+        ChoosingFile(Form.OFD, AddressOf Form.btnBrowseFile.PerformClick, source)
+        Return source
     End Function
 
     ''' <summary>
@@ -84,14 +94,15 @@ Public MustInherit Class ProgramTest
     End Function
 
     ''' <summary>
-    ''' Runs click while a file dialog that it opens is answered with file.
+    ''' Runs click while a file dialog that it opens is answered with the files, which share a
+    ''' folder.
     ''' </summary>
-    Protected Shared Function ChoosingFile(ByVal dialog As FileDialog, ByVal file As String, ByVal click As Action) As List(Of String)
-        dialog.InitialDirectory = Path.GetDirectoryName(file)
+    Protected Shared Function ChoosingFile(ByVal dialog As FileDialog, ByVal click As Action, ByVal ParamArray files() As String) As List(Of String)
+        dialog.InitialDirectory = Path.GetDirectoryName(files(0))
         Return Answering(click,
             Sub(shown)
                 Dim field As Func(Of String, Object) = Function(name) GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
-                CType(field("fileNameComboBox"), ComboBox).Text = file
+                CType(field("fileNameComboBox"), ComboBox).Text = If(files.Length = 1, files(0), String.Join(" ", files.Select(Function(f) """" & Path.GetFileName(f) & """")))
                 CType(field("openSaveButton"), Button).PerformClick()
             End Sub)
     End Function

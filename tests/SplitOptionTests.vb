@@ -1,12 +1,6 @@
 Public Class SplitOptionTests
     Inherits ProgramTest
 
-    Private Function ChooseSource(ByVal pages As Integer) As String
-        Dim source As String = MakePdf("source.pdf", pages)
-        ChoosingFile(Form.OFD, source, AddressOf Form.btnBrowseFile.PerformClick)
-        Return source
-    End Function
-
     <Fact>
     Public Sub SplitChecksEachInputInTurn()
         ChooseSource(3)
@@ -73,7 +67,7 @@ Public Class SplitOptionTests
         Form.txtbasefile.Text = "part"
         Answering(AddressOf Form.btnSplview.PerformClick)
         Dim second As String = MakePdf("second.pdf", 3)
-        ChoosingFile(Form.OFD, second, AddressOf Form.btnBrowseFile.PerformClick)
+        ChoosingFile(Form.OFD, AddressOf Form.btnBrowseFile.PerformClick, second)
         Assert.Equal({"second.pdf"}, Form.TabPDFPreview.TabPages.Cast(Of TabPage)().Select(Function(t) t.Text))
         Assert.Equal(second, Form.pdfPreview.Text)
         Assert.Equal(Folder & "/", Form.txtDestination.Text)

@@ -1,12 +1,6 @@
 Public Class SplitTests
     Inherits ProgramTest
 
-    Private Function ChooseSource(ByVal pages As Integer) As String
-        Dim source As String = MakePdf("source.pdf", pages)
-        ChoosingFile(Form.OFD, source, AddressOf Form.btnBrowseFile.PerformClick)
-        Return source
-    End Function
-
     <Fact>
     Public Sub ChoosingTheSourceReadsItAndShowsIt()
         Form.Radioinside.Checked = True
@@ -32,7 +26,7 @@ Public Class SplitTests
     <Fact>
     Public Sub AOnePageSourceGetsItsMessage()
         Dim source As String = MakePdf("one.pdf", 1)
-        Dim messages As List(Of String) = ChoosingFile(Form.OFD, source, AddressOf Form.btnBrowseFile.PerformClick)
+        Dim messages As List(Of String) = ChoosingFile(Form.OFD, AddressOf Form.btnBrowseFile.PerformClick, source)
         Assert.Single(messages)
         Assert.StartsWith("No Action can be taken on a single page file", messages(0))
     End Sub
@@ -50,5 +44,16 @@ Public Class SplitTests
         Assert.Equal({1, 3, 5, 7, 9}, PagesOf(Path.Combine(Folder, "part_2.pdf")))
         Assert.Equal({2, 4, 6, 8}, PagesOf(Path.Combine(Folder, "part_3.pdf")))
         Assert.Empty(Directory.GetFiles(".", "temp*.pdf"))
+    End Sub
+
+    <Fact>
+    Public Sub ARangePastTheLastPageStopsTheSplit()
+        ChooseSource(3)
+        Form.rdopagerng.Checked = True
+        Form.txtpagerange.Text = "2;4-5;1"
+        Form.txtbasefile.Text = "part"
+        Dim messages As List(Of String) = Answering(AddressOf Form.btnSplit.PerformClick)
+        Assert.Equal({"Page range greater than number of pages in the document"}, messages)
+        Assert.Equal({"part_0.pdf", "source.pdf"}, Directory.GetFiles(Folder).Select(AddressOf Path.GetFileName).OrderBy(Function(name) name))
     End Sub
 End Class
