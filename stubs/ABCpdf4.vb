@@ -1,8 +1,6 @@
 ' Stand-in for WebSupergoo.ABCpdf4, the commercial PDF library that the program was written for,
 ' which can't be had here. Only the members that the program calls; the PDF work is done by
 ' PDFsharp.
-Imports System.Globalization
-Imports System.IO
 Imports PdfSharp.Drawing
 Imports PdfSharp.Pdf
 Imports PdfSharp.Pdf.IO
@@ -83,7 +81,10 @@ Namespace WebSupergoo.ABCpdf4
             m_document = PdfReader.Open(New MemoryStream(m_bytes), PdfDocumentOpenMode.Import)
             m_page = 1
             Dim box As PdfRectangle = m_document.Pages(0).MediaBox
-            MediaBox.String = String.Join(" ", New Double() {box.X1, box.Y1, box.X2, box.Y2}.Select(Function(v) v.ToString(CultureInfo.InvariantCulture)))
+            MediaBox.Left = box.X1
+            MediaBox.Bottom = box.Y1
+            MediaBox.Right = box.X2
+            MediaBox.Top = box.Y2
         End Sub
 
         Public Function AddPage() As Integer

@@ -2,9 +2,6 @@
 ' be reached here. It listens on the address its caller gives (a 127.0.0.1 prefix such as
 ' "http://127.0.0.1:8731/") and refuses every operation: each SOAP request is answered with a
 ' SOAP fault naming the operation and the parameter values it received.
-Imports System.Net
-Imports System.Text
-Imports System.Xml.Linq
 
 Namespace LicenseDNAWebService
 

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports PdfSharp.Pdf
 Imports PdfSharp.Pdf.IO
 

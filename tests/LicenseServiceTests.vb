@@ -1,6 +1,3 @@
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Web.Services.Protocols
 Imports PDFSplitMerge.LicenseDNAWebService
 
 ''' <summary>
