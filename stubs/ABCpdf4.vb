@@ -56,7 +56,6 @@ Namespace WebSupergoo.ABCpdf4
     Public Class Doc
         Private m_document As New PdfDocument()
         Private m_bytes As Byte()
-        Private m_page As Integer
 
         Public ReadOnly Property MediaBox As New XRect()
         Public ReadOnly Property Rect As New XRect()
@@ -68,18 +67,11 @@ Namespace WebSupergoo.ABCpdf4
         End Property
 
         Public Property Page As Integer
-            Get
-                Return m_page
-            End Get
-            Set(ByVal value As Integer)
-                m_page = value
-            End Set
-        End Property
 
         Public Sub Read(ByVal path As String)
             m_bytes = File.ReadAllBytes(path)
             m_document = PdfReader.Open(New MemoryStream(m_bytes), PdfDocumentOpenMode.Import)
-            m_page = 1
+            Page = 1
             Dim box As PdfRectangle = m_document.Pages(0).MediaBox
             MediaBox.Left = box.X1
             MediaBox.Bottom = box.Y1
@@ -97,7 +89,7 @@ Namespace WebSupergoo.ABCpdf4
         ''' Draws page pageNumber of source into Rect on the current page.
         ''' </summary>
         Public Sub AddImageDoc(ByVal source As Doc, ByVal pageNumber As Integer, ByVal sourceRect As XRect)
-            Dim target As PdfPage = m_document.Pages(m_page - 1)
+            Dim target As PdfPage = m_document.Pages(Page - 1)
             Using form As XPdfForm = XPdfForm.FromStream(New MemoryStream(source.m_bytes))
                 form.PageNumber = pageNumber
                 Using gfx As XGraphics = XGraphics.FromPdfPage(target)
@@ -110,8 +102,7 @@ Namespace WebSupergoo.ABCpdf4
         ''' Adds all of source's pages at the end.
         ''' </summary>
         Public Sub Append(ByVal source As Doc)
-            Dim imported As PdfDocument = PdfReader.Open(New MemoryStream(source.m_bytes), PdfDocumentOpenMode.Import)
-            For Each sourcePage As PdfPage In imported.Pages
+            For Each sourcePage As PdfPage In source.m_document.Pages
                 m_document.AddPage(sourcePage)
             Next
         End Sub
@@ -126,7 +117,7 @@ Namespace WebSupergoo.ABCpdf4
         Public Sub Clear()
             m_document = New PdfDocument()
             m_bytes = Nothing
-            m_page = 0
+            Page = 0
         End Sub
     End Class
 
