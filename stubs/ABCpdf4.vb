@@ -56,6 +56,8 @@ Namespace WebSupergoo.ABCpdf4
     Public Class Doc
         Private m_document As New PdfDocument()
         Private m_bytes As Byte()
+        ' The pages of this document as a form to draw elsewhere, made on first use after Read.
+        Private m_form As XPdfForm
 
         Public ReadOnly Property MediaBox As New XRect()
         Public ReadOnly Property Rect As New XRect()
@@ -70,6 +72,7 @@ Namespace WebSupergoo.ABCpdf4
 
         Public Sub Read(ByVal path As String)
             m_bytes = File.ReadAllBytes(path)
+            m_form = Nothing
             m_document = PdfReader.Open(New MemoryStream(m_bytes), PdfDocumentOpenMode.Import)
             Page = 1
             Dim box As PdfRectangle = m_document.Pages(0).MediaBox
@@ -90,11 +93,12 @@ Namespace WebSupergoo.ABCpdf4
         ''' </summary>
         Public Sub AddImageDoc(ByVal source As Doc, ByVal pageNumber As Integer, ByVal sourceRect As XRect)
             Dim target As PdfPage = m_document.Pages(Page - 1)
-            Using form As XPdfForm = XPdfForm.FromStream(New MemoryStream(source.m_bytes))
-                form.PageNumber = pageNumber
-                Using gfx As XGraphics = XGraphics.FromPdfPage(target)
-                    gfx.DrawImage(form, Rect.Left - MediaBox.Left, MediaBox.Top - Rect.Top, Rect.Width, Rect.Height)
-                End Using
+            If source.m_form Is Nothing Then
+                source.m_form = XPdfForm.FromStream(New MemoryStream(source.m_bytes))
+            End If
+            source.m_form.PageNumber = pageNumber
+            Using gfx As XGraphics = XGraphics.FromPdfPage(target)
+                gfx.DrawImage(source.m_form, Rect.Left - MediaBox.Left, MediaBox.Top - Rect.Top, Rect.Width, Rect.Height)
             End Using
         End Sub
 
@@ -117,6 +121,7 @@ Namespace WebSupergoo.ABCpdf4
         Public Sub Clear()
             m_document = New PdfDocument()
             m_bytes = Nothing
+            m_form = Nothing
             Page = 0
         End Sub
     End Class
