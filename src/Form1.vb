@@ -590,12 +590,13 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Runs the same split as btnSplit, then adds one preview tab per non-empty split name and
-    ''' shows the first split file.
+    ''' Clears the names of an earlier split, runs the same split as btnSplit, then adds one
+    ''' preview tab per non-empty split name and shows the first split file.
     ''' </summary>
     Private Sub btnSplview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSplview.Click
 
         If checkTextFields() Then
+            removePreFile()
             Dim baseFileName As String
             Dim objSplit As New PDFSplitMerge.clsSplit
 

@@ -60,6 +60,20 @@ Public Class SplitOptionTests
     End Sub
 
     <Fact>
+    Public Sub SplitAndViewShowsOnlyItsOwnOutputs()
+        Form.Radioinside.Checked = True
+        ChooseSource(4)
+        Form.txtpage.Text = "1"
+        Form.txtbasefile.Text = "bb"
+        Answering(AddressOf Form.btnSplit.PerformClick)
+        ChoosingFile(Form.OFD, AddressOf Form.btnBrowseFile.PerformClick, MakePdf("alpha.pdf", 3))
+        Form.txtpage.Text = "3"
+        Form.txtbasefile.Text = "aa"
+        Answering(AddressOf Form.btnSplview.PerformClick)
+        Assert.Equal({"alpha.pdf", "aa_1.pdf"}, Form.TabPDFPreview.TabPages.Cast(Of TabPage)().Select(Function(t) t.Text))
+    End Sub
+
+    <Fact>
     Public Sub NewSourceAfterSplitAndViewLeavesOneTab()
         Form.Radioinside.Checked = True
         ChooseSource(4)
