@@ -214,7 +214,7 @@ Public Class clsSplit
     ''' </summary>
     Public Sub splitByNPages(ByVal PDFSourceFile As String, ByVal PDFDestinationPath As String, ByVal DestPDFFileName As String, ByVal PageN As Integer)
 
-        Dim stotnopost As Integer
+        Dim chunkNo As Integer
         Dim cont As Integer
         Dim n As Integer
         Dim i As Integer
@@ -239,12 +239,12 @@ Public Class clsSplit
 
             If cont = PageN Then
 
-                stotnopost = stotnopost + 1
+                chunkNo = chunkNo + 1
                 ' Collapses a doubled backslash when the path already ends in one. Chunk numbers
                 ' start at 1, but array slots start at 0.
-                tmpDestPDFFileName = Replace(PDFDestinationPath & "\" & DestPDFFileName & "_" & stotnopost & ".pdf", "\\", "\")
-                pdf.splitNFileNames(stotnopost - 1) = DestPDFFileName & "_" & stotnopost & ".pdf"
-                pdf.splitNFilePath(stotnopost - 1) = tmpDestPDFFileName
+                tmpDestPDFFileName = Replace(PDFDestinationPath & "\" & DestPDFFileName & "_" & chunkNo & ".pdf", "\\", "\")
+                pdf.splitNFileNames(chunkNo - 1) = DestPDFFileName & "_" & chunkNo & ".pdf"
+                pdf.splitNFilePath(chunkNo - 1) = tmpDestPDFFileName
                 docout.Save(tmpDestPDFFileName)
                 ' Empties docout so the next chunk starts with no pages. Clear also resets its
                 ' page box and rect, so they are set from the source again.
@@ -258,9 +258,9 @@ Public Class clsSplit
 
         ' Saves the last, shorter chunk when the page count is not a multiple of PageN.
         If cont <> 0 Then
-            tmpDestPDFFileName = Replace(PDFDestinationPath & "\" & DestPDFFileName & "_" & stotnopost + 1 & ".pdf", "\\", "\")
-            pdf.splitNFileNames(stotnopost) = DestPDFFileName & "_" & stotnopost + 1 & ".pdf"
-            pdf.splitNFilePath(stotnopost) = tmpDestPDFFileName
+            tmpDestPDFFileName = Replace(PDFDestinationPath & "\" & DestPDFFileName & "_" & chunkNo + 1 & ".pdf", "\\", "\")
+            pdf.splitNFileNames(chunkNo) = DestPDFFileName & "_" & chunkNo + 1 & ".pdf"
+            pdf.splitNFilePath(chunkNo) = tmpDestPDFFileName
 
             docout.Save(tmpDestPDFFileName)
         End If
