@@ -243,8 +243,8 @@ Public Class clsSplit
                 ' Collapses a doubled backslash when the path already ends in one. Chunk numbers
                 ' start at 1, but array slots start at 0.
                 tmpDestPDFFileName = Replace(PDFDestinationPath & "\" & DestPDFFileName & "_" & chunkNo & ".pdf", "\\", "\")
-                pdf.splitNFileNames(chunkNo - 1) = DestPDFFileName & "_" & chunkNo & ".pdf"
-                pdf.splitNFilePath(chunkNo - 1) = tmpDestPDFFileName
+                pdf.splitFileNames(chunkNo - 1) = DestPDFFileName & "_" & chunkNo & ".pdf"
+                pdf.splitFilePath(chunkNo - 1) = tmpDestPDFFileName
                 docout.Save(tmpDestPDFFileName)
                 ' Empties docout so the next chunk starts with no pages. Clear also resets its
                 ' page box and rect, so they are set from the source again.
@@ -259,8 +259,8 @@ Public Class clsSplit
         ' Saves the last, shorter chunk when the page count is not a multiple of PageN.
         If cont <> 0 Then
             tmpDestPDFFileName = Replace(PDFDestinationPath & "\" & DestPDFFileName & "_" & chunkNo + 1 & ".pdf", "\\", "\")
-            pdf.splitNFileNames(chunkNo) = DestPDFFileName & "_" & chunkNo + 1 & ".pdf"
-            pdf.splitNFilePath(chunkNo) = tmpDestPDFFileName
+            pdf.splitFileNames(chunkNo) = DestPDFFileName & "_" & chunkNo + 1 & ".pdf"
+            pdf.splitFilePath(chunkNo) = tmpDestPDFFileName
 
             docout.Save(tmpDestPDFFileName)
         End If

@@ -9,9 +9,6 @@ Module pdf
     Public pageTo(1000) As Integer
     Public splitFileNames(1000) As String
     Public splitFilePath(1000) As String
-    ' Both split methods store their outputs in the same arrays, so Split and View shows either.
-    Public splitNFileNames() As String = splitFileNames
-    Public splitNFilePath() As String = splitFilePath
     Public showPreview As Boolean = True
 
     ''' <summary>
