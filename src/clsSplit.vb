@@ -58,7 +58,6 @@ Public Class clsSplit
         Dim i As Integer
         Dim doc As Doc
         Dim docout As Doc
-        Dim repage As Integer
 
         doc = New Doc()
         doc.Read(PDFSourceFile)
@@ -68,8 +67,6 @@ Public Class clsSplit
 
         docout.MediaBox.String = doc.MediaBox.String
         docout.Rect.String = doc.MediaBox.String
-
-        repage = n
 
         ' Only the upper bound is checked; on failure nothing is saved, so no output file exists
         ' for this range.
@@ -166,8 +163,6 @@ Public Class clsSplit
 
     Private Sub singlePageSplit(ByVal PDFSourceFile As String, ByVal PDFDestinationFile As String, ByVal PageNo As Integer)
 
-        Dim height As Long
-        Dim width As Long
         Dim n As Integer
         Dim i As Integer
         Dim doc As Doc
@@ -188,9 +183,6 @@ Public Class clsSplit
 
         docout.MediaBox.String = doc.MediaBox.String
         docout.Rect.String = doc.MediaBox.String
-
-        height = doc.MediaBox.Height()
-        width = doc.MediaBox.Width()
 
         For i = 1 To n
             If i = PageNo Then
@@ -329,7 +321,6 @@ Public Class clsSplit
     ''' </summary>
     Public Sub splitAndMerge(ByVal txtPageFileSeparator As String, ByVal sourcePDFFile As String, ByVal desPDFFilePath As String, ByVal destPDFFileName As String)
         Dim aryFileName() As String
-        Dim sourceFile As String
         Dim i As Integer
         Dim j As Integer
         Dim fileSplit() As String
