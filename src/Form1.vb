@@ -76,8 +76,6 @@ Public Class Form1
         Try
             Dim i As Integer
             myPDF = New Doc()
-            ' Indexes 0 to 1000, the same range that btnCancel2 clears.
-            Dim pagestr(1000) As String
             For i = fileNames.Length - 1 To 0 Step -1
 
                 pdf.filename(AddFileCounter) = fileNames(i)
@@ -87,8 +85,7 @@ Public Class Form1
                 pdf.pageTo(AddFileCounter) = pdf.totalPages(AddFileCounter)
                 ' Row text has the form (from-to/total). For example, a new twelve-page file shows
                 ' (1-12/12).
-                pagestr(AddFileCounter) = "(" & pdf.pageFrom(AddFileCounter) & "-" & pdf.pageTo(AddFileCounter) & "/" & pdf.totalPages(AddFileCounter) & ")"
-                With lstFiles.Items.Add(pagestr(AddFileCounter))
+                With lstFiles.Items.Add("(" & pdf.pageFrom(AddFileCounter) & "-" & pdf.pageTo(AddFileCounter) & "/" & pdf.totalPages(AddFileCounter) & ")")
                     .SubItems.Add(fileNames(i))
                 End With
                 AddFileCounter = AddFileCounter + 1
@@ -110,7 +107,6 @@ Public Class Form1
     Public Sub refreshList()
         Dim nextPos As Integer = 0
         Dim i As Integer
-        Dim pagestr(1000) As String
         lstFiles.Items.Clear()
         For i = 0 To pdf.filename.GetUpperBound(0)
             If Not pdf.filename(i) = "" Then
@@ -118,8 +114,7 @@ Public Class Form1
                 pdf.totalPages(nextPos) = pdf.totalPages(i)
                 pdf.pageFrom(nextPos) = pdf.pageFrom(i)
                 pdf.pageTo(nextPos) = pdf.pageTo(i)
-                pagestr(nextPos) = "(" & pdf.pageFrom(nextPos) & "-" & pdf.pageTo(nextPos) & "/" & pdf.totalPages(nextPos) & ")"
-                With lstFiles.Items.Add(pagestr(nextPos))
+                With lstFiles.Items.Add("(" & pdf.pageFrom(nextPos) & "-" & pdf.pageTo(nextPos) & "/" & pdf.totalPages(nextPos) & ")")
                     .SubItems.Add(pdf.filename(nextPos))
                 End With
 
